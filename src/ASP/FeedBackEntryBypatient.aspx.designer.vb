@@ -557,7 +557,7 @@ Namespace ASP
             table.TemplateControl = Me
             table.ID = "tblIp"
             CType(table, IAttributeAccessor).SetAttribute("class", "TableStyle")
-            CType(table, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 10%;" & vbCrLf & "                        background-color: #D2D2D2; margin-bottom: 0px; background-color: rgb(240, 240, 240);" & vbCrLf & "                        box-sizing: border-box;")
+            CType(table, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 10%;" & vbCrLf & "                        margin-bottom: 0px; background-color: rgb(240, 240, 240);" & vbCrLf & "                        box-sizing: border-box;")
             __BuildControl__control15(table.Rows)
             Return table
         End Function
