@@ -35,7 +35,7 @@ stop() { [ -f "$1" ] && kill "$(cat "$1")" 2>/dev/null; rm -f "$1"; sleep 1; }
 
 # FTP server for the signatures; its address is a setting in the data (HOSPITALSETTINGS).
 stop "$BUILD/ftp.pid" || true
-setsid nohup python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -u ftpuser -P ftppass -d "$BUILD/ftp" >"$BUILD/ftp.log" 2>&1 &
+setsid nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -u ftpuser -P ftppass -d "$BUILD/ftp" >"$BUILD/ftp.log" 2>&1 &
 echo $! >"$BUILD/ftp.pid"
 
 stop "$BUILD/mono.pid" || true
