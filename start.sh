@@ -39,7 +39,7 @@ setsid nohup /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -u ftpuser -P
 echo $! >"$BUILD/ftp.pid"
 
 stop "$BUILD/mono.pid" || true
-MONO_IOMAP=all setsid nohup fastcgi-mono-server4 /applications=/:"$ROOT/site" /socket=tcp:127.0.0.1:9000 >"$BUILD/mono.log" 2>&1 &
+setsid nohup fastcgi-mono-server4 /applications=/:"$ROOT/site" /socket=tcp:127.0.0.1:9000 >"$BUILD/mono.log" 2>&1 &
 echo $! >"$BUILD/mono.pid"
 
 nginx -p "$BUILD/nginx/" -c "$ROOT/conf/nginx.conf" -s stop 2>/dev/null || true
