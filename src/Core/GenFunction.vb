@@ -71,7 +71,6 @@ Namespace Cylaza.Mediware.CAS.Core
             Dim request As FtpWebRequest = CType(WebRequest.Create(url), FtpWebRequest)
             request.Method = method
             request.Credentials = New NetworkCredential(userName, password)
-            request.UseBinary = True
             Return request
         End Function
 
