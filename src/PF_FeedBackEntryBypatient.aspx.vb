@@ -485,11 +485,12 @@ Partial Class PF_FeedBackEntryBypatient
             ' False means no question had an answer above zero. Both save handlers then show a
             ' warning and skip the insert.
             If cnt > 0 Then
-                Dim rCount As Integer = _pfBll.GetRanksCnt()
-                ' Example: four answered questions worth 5, 4, 3 and 4 give RankTotal 16; with 6
-                ' ranks configured, PSI = 16 / (4 * 6) * 100 = 66.67. The divisor uses the number
-                ' of ranks, not the highest rank value.
-                PSI = (RankTotal / (cnt * rCount)) * 100
+                ' GetRanks lists the highest value first.
+                Dim topRank As Integer = CInt(_pfBll.GetRanks("").Rows(0)("PFN_VALUE"))
+                ' Example: four answered questions worth 5, 4, 3 and 4 give RankTotal 16; with
+                ' ranks 0 to 5 configured, PSI = 16 / (4 * 5) * 100 = 80. The divisor uses the
+                ' highest rank value, so a top answer to every question gives 100.
+                PSI = (RankTotal / (cnt * topRank)) * 100
                 _pfDto.PSI = PSI
                 Return True
             Else

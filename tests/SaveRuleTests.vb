@@ -16,14 +16,14 @@ Public Class SaveRuleTests
     End Function
 
     <Fact>
-    Public Sub ThePsiDividesByTheNumberOfRanksAndCountsOnlyAnswersAboveZero()
+    Public Sub ThePsiDividesByTheTopRankValueAndCountsOnlyAnswersAboveZero()
         WithRanks("INSERT INTO PF_RANK VALUES (100, 'NONE', '', 0)",
             Sub()
                 Dim slNo As String = NewFeedBack()
-                Save(SignIn("U1"), slNo, Rating(1, 5), "on", Rating(2, 4), "on", Rating(3, 0), "on")
-                Assert.Equal("5|4|0|-1|-1|-1", Scalar("SELECT STRING_AGG(PDN_ANSWER::TEXT, '|' ORDER BY PFOP_SLNO) FROM PF_FEEDBACKDETL WHERE PFB_SLNO = @p0", slNo))
-                ' (5 + 4) / (2 answers * 6 ranks) * 100
-                Assert.Equal(75D, CDec(Scalar("SELECT PBN_PSI FROM PF_FEEDBACK WHERE PFB_SLNO = @p0", slNo)))
+                Save(SignIn("U1"), slNo, Rating(1, 5), "on", Rating(2, 5), "on", Rating(3, 0), "on")
+                Assert.Equal("5|5|0|-1|-1|-1", Scalar("SELECT STRING_AGG(PDN_ANSWER::TEXT, '|' ORDER BY PFOP_SLNO) FROM PF_FEEDBACKDETL WHERE PFB_SLNO = @p0", slNo))
+                ' (5 + 5) / (2 answers * top rank 5) * 100, with ranks 0 to 5
+                Assert.Equal(100D, CDec(Scalar("SELECT PBN_PSI FROM PF_FEEDBACK WHERE PFB_SLNO = @p0", slNo)))
             End Sub)
     End Sub
 
