@@ -1042,24 +1042,18 @@ Namespace ASP
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control59(ByVal __ctrl As TableItemStyle)
             __ctrl.CssClass = "grdItemStyle"
-            Dim style As TableItemStyle = __ctrl
-            Dim height As New Unit(30.0, UnitType.Pixel)
-            style.Height = height
+            __ctrl.Height = New Unit(30.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control60(ByVal __ctrl As TableItemStyle)
             __ctrl.CssClass = "grdItemStyle"
-            Dim style As TableItemStyle = __ctrl
-            Dim height As New Unit(30.0, UnitType.Pixel)
-            style.Height = height
+            __ctrl.Height = New Unit(30.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control61(ByVal __ctrl As TableItemStyle)
-            Dim style As TableItemStyle = __ctrl
-            Dim height As New Unit(30.0, UnitType.Pixel)
-            style.Height = height
+            __ctrl.Height = New Unit(30.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
@@ -1088,12 +1082,10 @@ Namespace ASP
 
         Public Sub __DataBind__control67(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As IDataItemContainer
-            Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            container = CType(target.BindingContainer, IDataItemContainer)
-            Dim literal As DataBoundLiteralControl = target
-            Dim index As Integer = 0
+            Dim literal As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
+            container = CType(literal.BindingContainer, IDataItemContainer)
             Dim dataItem As Object = container.DataItem
-            literal.SetDataBoundString(index, System.Convert.ToString(dataItem("SiNO"), CultureInfo.CurrentCulture))
+            literal.SetDataBoundString(0, System.Convert.ToString(dataItem("SiNO"), CultureInfo.CurrentCulture))
         End Sub
 
         <DebuggerNonUserCode()> _
@@ -1108,9 +1100,8 @@ Namespace ASP
 
         Public Sub __DataBinding__control68(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim container As IDataItemContainer
-            Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-            container = CType(target.BindingContainer, IDataItemContainer)
-            Dim hidden As HtmlInputHidden = target
+            Dim hidden As HtmlInputHidden = CType(sender, HtmlInputHidden)
+            container = CType(hidden.BindingContainer, IDataItemContainer)
             Dim dataItem As Object = container.DataItem
             hidden.Value = System.Convert.ToString(dataItem("GRC_DESC"), CultureInfo.CurrentCulture)
         End Sub
@@ -1477,15 +1468,11 @@ Namespace ASP
             textBox.TemplateControl = Me
             textBox.ApplyStyleSheetSkin(Me)
             textBox.ID = "txtRemarks"
-            Dim heightTarget As TextBox = textBox
-            Dim size As New Unit(18.0, UnitType.Pixel)
-            heightTarget.Height = size
+            textBox.Height = New Unit(18.0, UnitType.Pixel)
             textBox.TextMode = TextBoxMode.MultiLine
             CType(textBox, IAttributeAccessor).SetAttribute("Style", "resize: none;")
             textBox.CssClass = "txt"
-            Dim widthTarget As TextBox = textBox
-            size = New Unit(220.0, UnitType.Pixel)
-            widthTarget.Width = size
+            textBox.Width = New Unit(220.0, UnitType.Pixel)
             textBox.MaxLength = 4000
             Return textBox
         End Function
@@ -1502,30 +1489,22 @@ Namespace ASP
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control111(ByVal __ctrl As Style)
-            Dim style As Style = __ctrl
-            Dim width As New Unit(220.0, UnitType.Pixel)
-            style.Width = width
+            __ctrl.Width = New Unit(220.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control112(ByVal __ctrl As TableItemStyle)
-            Dim style As TableItemStyle = __ctrl
-            Dim width As New Unit(220.0, UnitType.Pixel)
-            style.Width = width
+            __ctrl.Width = New Unit(220.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control113(ByVal __ctrl As TableItemStyle)
-            Dim style As TableItemStyle = __ctrl
-            Dim width As New Unit(220.0, UnitType.Pixel)
-            style.Width = width
+            __ctrl.Width = New Unit(220.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
         Private Sub __BuildControl__control114(ByVal __ctrl As TableItemStyle)
-            Dim style As TableItemStyle = __ctrl
-            Dim width As New Unit(220.0, UnitType.Pixel)
-            style.Width = width
+            __ctrl.Width = New Unit(220.0, UnitType.Pixel)
         End Sub
 
         <DebuggerNonUserCode()> _
@@ -1580,15 +1559,12 @@ Namespace ASP
             grid.CssClass = "CommonTable dataTable"
             grid.GridLines = GridLines.None
             CType(grid, IAttributeAccessor).SetAttribute("Style", "border-collapse: inherit;")
-            Dim widthTarget As GridView = grid
-            Dim width As New Unit(100.0, UnitType.Percentage)
-            widthTarget.Width = width
-            Dim keysTarget As GridView = grid
+            grid.Width = New Unit(100.0, UnitType.Percentage)
             Dim keyNames(2) As String
             keyNames(0) = "PFOP_SLNO"
             keyNames(1) = "GR_CODE"
             keyNames(2) = "SG_CODE"
-            keysTarget.DataKeyNames = keyNames
+            grid.DataKeyNames = keyNames
             __BuildControl__control59(grid.RowStyle)
             __BuildControl__control60(grid.AlternatingRowStyle)
             __BuildControl__control61(grid.HeaderStyle)
