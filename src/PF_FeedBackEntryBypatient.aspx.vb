@@ -68,7 +68,6 @@ Partial Class PF_FeedBackEntryBypatient
 
     Public Function loadrank() As Boolean
         Try
-            Dim rank1 As New PFeedBackRankDto()
             Dim sHtml As String
             Dim i As Integer
             Dim dr As DataRow
